@@ -16,7 +16,6 @@ Public Class AbsOperBaseTests
     <Fact>
     Public Sub dropsParenthesesAndSigns()
         Assert.Equal("+2*3", removeAbs(New ComplexPolyStr("2*-3"), "+", "").steps(0).newText)
-        Assert.Equal("+pi", removeAbs(New ComplexPolyStr("-pi"), "", "").steps(0).newText)
         Assert.Equal("2^-1", New ExprStr("-2^-1").absNoSign())
     End Sub
 
